@@ -54,14 +54,14 @@ Public Class BaLSettings
             TextBoxMoney.Text = Reader.ReadInt64()
 
             '######MATCH LEVEL######
-            Reader.BaseStream.Position = 6592
+            Reader.BaseStream.Position = 6596
             ' Each setting is one byte shown as a decimal string. Its TextChanged handler below
             ' turns that string into combo text, for example byte 2 becomes "2" and then
             ' "Advanced".
             TextBoxMatch.Text = Reader.ReadByte()
 
             '######MATCH TYP######
-            Reader.BaseStream.Position = 6596
+            Reader.BaseStream.Position = 6592
             TextBoxTime.Text = Reader.ReadByte()
 
             '######CURRENCY UNIT######
