@@ -14,8 +14,7 @@ Public Class BaLSettingsTests
                               Assert.False(form.ButtonSave.Enabled)
                               Assert.Equal(Color.Yellow, form.TextBoxMoney.BackColor)
                               Assert.Equal(Color.Yellow, form.NumericUpDownNewMoney.BackColor)
-                              form.Close()
-                              Return True
+                              Return Closed(form)
                           End Function))
     End Sub
 
@@ -30,11 +29,7 @@ Public Class BaLSettingsTests
                               readme.Close()
                               Return True
                           End Function,
-                          Function(form)
-                              If Not returned Then Return False
-                              form.Close()
-                              Return True
-                          End Function))
+                          Function(form) returned AndAlso Closed(form)))
     End Sub
 
     <Fact>
@@ -51,10 +46,8 @@ Public Class BaLSettingsTests
     <Fact>
     Public Sub OpenShowsTheSavesSettingsAndKeepsItsPlaintextBeside()
         Dim save = WriteSave()
-        Assert.True(Drive(Later(Sub(form) form.OpenToolStripMenuItem.PerformClick()),
-                          Function(form) Answer("Open", save),
+        Assert.True(Drive(Opening(save, "Open",
                           Function(form)
-                              If Not returned Then Return False
                               Assert.Equal(Money.ToString(), form.TextBoxMoney.Text)
                               Assert.Equal("Advanced", form.ComboBoxMatch.Text)
                               Assert.Equal("20 Minutes", form.ComboBoxTime.Text)
@@ -63,26 +56,22 @@ Public Class BaLSettingsTests
                               Assert.True(form.GroupBox2.Enabled)
                               Assert.True(form.ButtonSave.Enabled)
                               Assert.False(form.OpenToolStripMenuItem.Enabled)
-                              form.Close()
-                              Return True
-                          End Function))
+                              Return Closed(form)
+                          End Function)))
         Assert.Equal(plain, File.ReadAllBytes(save & ".bak"))
     End Sub
 
     <Fact>
     Public Sub CancelledOpenLeavesTheFormAsItStarted()
         Dim save = WriteSave()
-        Assert.True(Drive(Later(Sub(form) form.OpenToolStripMenuItem.PerformClick()),
-                          Function(form) Answer("Cancel"),
+        Assert.True(Drive(Opening(save, "Cancel",
                           Function(form)
-                              If Not returned Then Return False
                               Assert.Equal("", form.TextBoxPfad.Text)
                               Assert.False(form.GroupBox2.Enabled)
                               Assert.False(form.ButtonSave.Enabled)
                               Assert.True(form.OpenToolStripMenuItem.Enabled)
-                              form.Close()
-                              Return True
-                          End Function))
+                              Return Closed(form)
+                          End Function)))
         Assert.False(File.Exists(save & ".bak"))
     End Sub
 
@@ -117,10 +106,8 @@ Public Class BaLSettingsTests
     ' returns the message that the save showed.
     Private Function OpenAndSave(save As String, edit As Action(Of Global.BaLSettings.BaLSettings)) As String
         Dim message As String = Nothing
-        Assert.True(Drive(Later(Sub(form) form.OpenToolStripMenuItem.PerformClick()),
-                          Function(form) Answer("Open", save),
+        Assert.True(Drive(Opening(save, "Open",
                           Function(form)
-                              If Not returned Then Return False
                               edit(form)
                               Return True
                           End Function,
@@ -132,11 +119,7 @@ Public Class BaLSettingsTests
                               box.Close()
                               Return True
                           End Function,
-                          Function(form)
-                              If Not returned Then Return False
-                              form.Close()
-                              Return True
-                          End Function))
+                          Function(form) returned AndAlso Closed(form))))
         Return message
     End Function
 
@@ -157,6 +140,21 @@ Public Class BaLSettingsTests
         Return save
     End Function
 
+    ' Steps that choose the save in the file dialog and press its button of that text, then wait
+    ' for the open handler to come back before the steps that follow.
+    Private Function Opening(save As String, button As String, ParamArray more() As Func(Of Global.BaLSettings.BaLSettings, Boolean)) As Func(Of Global.BaLSettings.BaLSettings, Boolean)()
+        Dim steps As Func(Of Global.BaLSettings.BaLSettings, Boolean)() = {
+            Later(Sub(form) form.OpenToolStripMenuItem.PerformClick()),
+            Function(form) Answer(button, save),
+            Function(form) returned}
+        Return steps.Concat(more).ToArray()
+    End Function
+
+    Private Shared Function Closed(form As Form) As Boolean
+        form.Close()
+        Return True
+    End Function
+
     ' A step that starts a click after the tick, so that a modal dialog it opens leaves the timer
     ' running; returned turns True once the click's handler has come back.
     Private Function Later(click As Action(Of Global.BaLSettings.BaLSettings)) As Func(Of Global.BaLSettings.BaLSettings, Boolean)
@@ -172,11 +170,11 @@ Public Class BaLSettingsTests
 
     ' Answers the open-file dialog: types the save's path into its file-name box, which holds
     ' "*.bin", and presses the button of that text. False while the dialog is not up.
-    Private Shared Function Answer(button As String, Optional save As String = Nothing) As Boolean
+    Private Shared Function Answer(button As String, save As String) As Boolean
         For Each dialog In Application.OpenForms.Cast(Of Form)().ToList()
             Dim name = Controls(Of ComboBox)(dialog).FirstOrDefault(Function(c) c.Text = "*.bin")
             If name Is Nothing OrElse Not dialog.Visible Then Continue For
-            If save IsNot Nothing Then name.Text = save
+            name.Text = save
             Controls(Of Button)(dialog).First(Function(b) b.Text = button).PerformClick()
             Return True
         Next
