@@ -47,34 +47,34 @@ Public Class BaLSettings
 
             ' File.Open without an access argument opens for read/write with no sharing. The
             ' reader must be closed before the save handler can open the file again.
-            Dim Reader As New IO.BinaryReader(IO.File.Open(TextBoxPfad.Text + ".bak", FileMode.Open))
-            ' Reads eight bytes as a little-endian Int64. Assigning it to Text fires
-            ' TextBoxMoney_TextChanged, which copies the value into the editable money control.
-            Reader.BaseStream.Position = 1692896
-            TextBoxMoney.Text = Reader.ReadInt64()
+            Using Reader As New IO.BinaryReader(IO.File.Open(TextBoxPfad.Text + ".bak", FileMode.Open))
+                ' Reads eight bytes as a little-endian Int64. Assigning it to Text fires
+                ' TextBoxMoney_TextChanged, which copies the value into the editable money control.
+                Reader.BaseStream.Position = 1692896
+                TextBoxMoney.Text = Reader.ReadInt64()
 
-            '######MATCH LEVEL######
-            Reader.BaseStream.Position = 6596
-            ' Each setting is one byte shown as a decimal string. Its TextChanged handler below
-            ' turns that string into combo text, for example byte 2 becomes "2" and then
-            ' "Advanced".
-            TextBoxMatch.Text = Reader.ReadByte()
+                '######MATCH LEVEL######
+                Reader.BaseStream.Position = 6592
+                ' Each setting is one byte shown as a decimal string. Its TextChanged handler below
+                ' turns that string into combo text, for example byte 2 becomes "2" and then
+                ' "Advanced".
+                TextBoxMatch.Text = Reader.ReadByte()
 
-            '######MATCH TYP######
-            Reader.BaseStream.Position = 6592
-            TextBoxTime.Text = Reader.ReadByte()
+                '######MATCH TYP######
+                Reader.BaseStream.Position = 6596
+                TextBoxTime.Text = Reader.ReadByte()
 
-            '######CURRENCY UNIT######
-            Reader.BaseStream.Position = 6620
-            TextBoxGeld.Text = Reader.ReadByte()
+                '######CURRENCY UNIT######
+                Reader.BaseStream.Position = 6620
+                TextBoxGeld.Text = Reader.ReadByte()
 
-            '######MARKET UNIT######
-            Reader.BaseStream.Position = 6628
-            TextBoxMarket.Text = Reader.ReadByte()
+                '######MARKET UNIT######
+                Reader.BaseStream.Position = 6628
+                TextBoxMarket.Text = Reader.ReadByte()
 
-            ' Closing the reader also closes the stream, releasing the ".bak" for the save
-            ' handler.
-            Reader.Close()
+                ' End Using closes the reader and its stream, even when a read throws, releasing
+                ' the ".bak" for the save handler.
+            End Using
 
             ' Editing and saving open up only after a file is loaded. Disabling Open keeps the
             ' path box and the ".bak" tied to this one file for the session.
@@ -102,6 +102,12 @@ Public Class BaLSettings
     Private Sub ButtonSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave.Click
 
         '#####new money######
+        ' A save before this one removed the ".bak", so it is made again from the saved file.
+        If Not File.Exists(TextBoxPfad.Text + ".bak") Then
+            Dim Saved = File.ReadAllBytes(TextBoxPfad.Text)
+            _decrypt(Saved, Saved.Length)
+            File.WriteAllBytes(TextBoxPfad.Text + ".bak", Saved)
+        End If
         Dim Writer As New IO.BinaryWriter(IO.File.Open(TextBoxPfad.Text + ".bak", FileMode.Open))
 
         ' The writer edits the ".bak" in place, so only the bytes written here change and the rest
@@ -118,42 +124,42 @@ Public Class BaLSettings
             ' combo through its TextChanged handler, then writes it as a single byte. With
             ' SelectedIndex -1 no branch runs and that byte keeps its loaded value.
             TextBoxMatch.Text = "0"
-            Writer.BaseStream.Position = 6596
+            Writer.BaseStream.Position = 6592
             Dim Match As Byte = TextBoxMatch.Text
             Writer.Write(Match)
         End If
 
         If ComboBoxMatch.SelectedIndex = 1 Then
             TextBoxMatch.Text = "1"
-            Writer.BaseStream.Position = 6596
+            Writer.BaseStream.Position = 6592
             Dim Match As Byte = TextBoxMatch.Text
             Writer.Write(Match)
         End If
 
         If ComboBoxMatch.SelectedIndex = 2 Then
             TextBoxMatch.Text = "2"
-            Writer.BaseStream.Position = 6596
+            Writer.BaseStream.Position = 6592
             Dim Match As Byte = TextBoxMatch.Text
             Writer.Write(Match)
         End If
 
         If ComboBoxMatch.SelectedIndex = 3 Then
             TextBoxMatch.Text = "3"
-            Writer.BaseStream.Position = 6596
+            Writer.BaseStream.Position = 6592
             Dim Match As Byte = TextBoxMatch.Text
             Writer.Write(Match)
         End If
 
         If ComboBoxMatch.SelectedIndex = 4 Then
             TextBoxMatch.Text = "4"
-            Writer.BaseStream.Position = 6596
+            Writer.BaseStream.Position = 6592
             Dim Match As Byte = TextBoxMatch.Text
             Writer.Write(Match)
         End If
 
         If ComboBoxMatch.SelectedIndex = 5 Then
             TextBoxMatch.Text = "5"
-            Writer.BaseStream.Position = 6596
+            Writer.BaseStream.Position = 6592
             Dim Match As Byte = TextBoxMatch.Text
             Writer.Write(Match)
         End If
@@ -163,42 +169,42 @@ Public Class BaLSettings
         If ComboBoxTime.SelectedIndex = 0 Then
             ' Same pattern for match length, which has six combo entries and so indices 0 to 5.
             TextBoxTime.Text = "0"
-            Writer.BaseStream.Position = 6592
+            Writer.BaseStream.Position = 6596
             Dim Time As Byte = TextBoxTime.Text
             Writer.Write(Time)
         End If
 
         If ComboBoxTime.SelectedIndex = 1 Then
             TextBoxTime.Text = "1"
-            Writer.BaseStream.Position = 6592
+            Writer.BaseStream.Position = 6596
             Dim Time As Byte = TextBoxTime.Text
             Writer.Write(Time)
         End If
 
         If ComboBoxTime.SelectedIndex = 2 Then
             TextBoxTime.Text = "2"
-            Writer.BaseStream.Position = 6592
+            Writer.BaseStream.Position = 6596
             Dim Time As Byte = TextBoxTime.Text
             Writer.Write(Time)
         End If
 
         If ComboBoxTime.SelectedIndex = 3 Then
             TextBoxTime.Text = "3"
-            Writer.BaseStream.Position = 6592
+            Writer.BaseStream.Position = 6596
             Dim Time As Byte = TextBoxTime.Text
             Writer.Write(Time)
         End If
 
         If ComboBoxTime.SelectedIndex = 4 Then
             TextBoxTime.Text = "4"
-            Writer.BaseStream.Position = 6592
+            Writer.BaseStream.Position = 6596
             Dim Time As Byte = TextBoxTime.Text
             Writer.Write(Time)
         End If
 
         If ComboBoxTime.SelectedIndex = 5 Then
             TextBoxTime.Text = "5"
-            Writer.BaseStream.Position = 6592
+            Writer.BaseStream.Position = 6596
             Dim Time As Byte = TextBoxTime.Text
             Writer.Write(Time)
         End If

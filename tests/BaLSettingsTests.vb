@@ -79,18 +79,18 @@ Public Class BaLSettingsTests
     '#####edit and save
     '########################
     <Fact>
-    Public Sub SaveWritesTheEditedSettingsBackEncrypted()
+    Public Sub SaveWritesTheEditedSettingsBackEncryptedEachTime()
         Dim save = WriteSave()
         Assert.Equal("BaL Settings saved...", OpenAndSave(save, Sub(form)
                                                                  form.NumericUpDownNewMoney.Value = 987654321
                                                                  form.ComboBoxMatch.SelectedIndex = 4
-                                                                 form.ComboBoxTime.SelectedIndex = 5
-                                                             End Sub))
+                                                             End Sub,
+                                                             Sub(form) form.ComboBoxTime.SelectedIndex = 5))
         Dim data = File.ReadAllBytes(save)
         Global.BaLSettings.BaLSettings._decrypt(data, data.Length)
         Assert.Equal(987654321L, BitConverter.ToInt64(data, 1692896))
-        Assert.Equal(4, data(6596))
-        Assert.Equal(5, data(6592))
+        Assert.Equal(4, data(6592))
+        Assert.Equal(5, data(6596))
         Assert.False(File.Exists(save & ".bak"))
     End Sub
 
@@ -102,24 +102,28 @@ Public Class BaLSettingsTests
         Assert.Equal(encrypted, File.ReadAllBytes(save))
     End Sub
 
-    ' Opens the save through the file dialog, edits the form, saves and closes the message box;
-    ' returns the message that the save showed.
-    Private Function OpenAndSave(save As String, edit As Action(Of Global.BaLSettings.BaLSettings)) As String
+    ' Opens the save through the file dialog, then for each edit edits the form, saves and closes
+    ' the message box; returns the message that the last save showed.
+    Private Function OpenAndSave(save As String, ParamArray edits() As Action(Of Global.BaLSettings.BaLSettings)) As String
         Dim message As String = Nothing
-        Assert.True(Drive(Opening(save, "Open",
-                          Function(form)
-                              edit(form)
-                              Return True
-                          End Function,
-                          Later(Sub(form) form.ButtonSave.PerformClick()),
-                          Function(form)
-                              Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Text = "Done...")
-                              If box Is Nothing OrElse Not box.Visible Then Return False
-                              message = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)
-                              box.Close()
-                              Return True
-                          End Function,
-                          Function(form) returned AndAlso Closed(form))))
+        Dim steps = Opening(save, "Open").ToList()
+        For Each edit In edits
+            steps.Add(Function(form)
+                          edit(form)
+                          Return True
+                      End Function)
+            steps.Add(Later(Sub(form) form.ButtonSave.PerformClick()))
+            steps.Add(Function(form)
+                          Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Text = "Done...")
+                          If box Is Nothing OrElse Not box.Visible Then Return False
+                          message = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)
+                          box.Close()
+                          Return True
+                      End Function)
+            steps.Add(Function(form) returned)
+        Next
+        steps.Add(AddressOf Closed)
+        Assert.True(Drive(steps.ToArray()))
         Return message
     End Function
 
@@ -128,8 +132,8 @@ Public Class BaLSettingsTests
     Private Function WriteSave() As String
         plain = Enumerable.Range(0, 1692904).Select(Function(i) CByte(i Mod 251)).ToArray()
         BitConverter.GetBytes(Money).CopyTo(plain, 1692896)
-        plain(6596) = 2
-        plain(6592) = 3
+        plain(6592) = 2
+        plain(6596) = 3
         plain(6620) = 1
         plain(6628) = 0
         encrypted = CType(plain.Clone(), Byte())
